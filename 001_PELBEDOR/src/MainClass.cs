@@ -330,5 +330,31 @@ namespace PELBEDOR
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [DispId(1610809548)]
         public virtual extern void set_ECR_Setup_DIRECT_Details_Kabel_PLU_15([In] float Value);
+
+        [DispId(1745027277)]
+        public virtual extern bool Simulate
+        {
+            [DispId(1745027277)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+            get;
+            [DispId(1745027277)]
+            [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+            [param: In]
+            set;
+        }
+
+        public virtual extern event __Main_ErrorsEventHandler Errors;
+
+        public virtual extern event __Main_PrintingEventHandler Printing;
+
+        public virtual extern event __Main_LicenseMessageEventHandler LicenseMessage;
+
+        public virtual extern event __Main_MessageEventHandler Message;
+
+        public virtual extern event __Main_GrandTotalEventHandler GrandTotal;
+
+        public virtual extern event __Main_ChangeEventHandler Change;
+
+        public virtual extern event __Main_SetUpEventHandler ECRSetUp;
     }
 }

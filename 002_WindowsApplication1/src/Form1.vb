@@ -5,7 +5,7 @@ Public Class Form1
         Log("Return to the customer: " & Money)
     End Sub
 
-    Private Sub PELBEDOR_1_ECRSetUp(ByVal Information As String) Handles PELBEDOR_1.ECRSetUp
+    Private Sub PELBEDOR_1_ECRSetUp(ByVal Information As String) Handles PELBEDOR_1.SetUp
         Log(Information)
     End Sub
 
@@ -36,7 +36,7 @@ Public Class Form1
 
     Private Sub Button_openDrawer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_openDrawer.Click
         PrepareECR()
-        PELBEDOR_1.Open_Drawer(PELBEDOR.Drawers.Drawer_1)
+        PELBEDOR_1.Open_Drawer(PELBEDOR.Drawers.Drawer1)
     End Sub
 
     Private Function get_ECR() As PELBEDOR.ECRType
@@ -70,9 +70,9 @@ Public Class Form1
     End Sub
 
     Private Sub PrepareECR_Direct()
-        Dim objECRSetup As PELBEDOR.ECRSetUp
+        Dim objECRSetup As JalbeNia.Business.PELBEDOR_Net.ECRSetUp
 
-        objECRSetup = New PELBEDOR.ECRSetUp
+        objECRSetup = New JalbeNia.Business.PELBEDOR_Net.ECRSetUp
 
         objECRSetup.ECR = Me.get_ECR
         objECRSetup.COM_Port = PELBEDOR.COMPort.COM2
@@ -114,19 +114,19 @@ Public Class Form1
             objECRSetup.ECRDetails.Kabel.PLU.PLU15 = 20
         End If
 
-        PELBEDOR_1.ECR_Setup = objECRSetup
+        PELBEDOR_1.set_ECR_Setup(objECRSetup)
     End Sub
 
     Private Sub Button_Matricola_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Matricola.Click
         PrepareECR()
-        MsgBox(PELBEDOR_1.ECR_SerialNumber)
+        MsgBox(PELBEDOR_1.get_ECR_SerialNumber())
 
 
     End Sub
 
     Private Sub Button_Firmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Firmware.Click
         PrepareECR()
-        MsgBox(PELBEDOR_1.ECR_Firmware)
+        MsgBox(PELBEDOR_1.get_ECR_Firmware())
 
     End Sub
 
@@ -136,18 +136,18 @@ Public Class Form1
     End Sub
 
     Private Sub Button_Get_Setup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Get_Setup.Click
-        Dim t As PELBEDOR.ECRSetUp
-        t = PELBEDOR_1.ECRSetup
+        Dim t As JalbeNia.Business.PELBEDOR_Net.ECRSetUp
+        t = PELBEDOR_1.get_ECRSetup()
     End Sub
 
     Private Sub Button_version_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_version.Click
 
-        MsgBox(PELBEDOR_1.Version)
+        MsgBox(PELBEDOR_1.get_Version())
     End Sub
 
     Private Sub Command_Setup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command_Setup.Click
         PrepareECR()
-        MsgBox(PELBEDOR_1.ECR_SetUpSuggested, MsgBoxStyle.Information)
+        MsgBox(PELBEDOR_1.get_ECR_SetUpSuggested(), MsgBoxStyle.Information)
     End Sub
 
     Private Sub Command_Bill_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command_Bill.Click
@@ -156,7 +156,7 @@ Public Class Form1
         ' values and the loop goes on. For example, "Item3,10.35,20,1,50" has five fields, so both
         ' description lines stay empty.
         On Error Resume Next
-        Dim temp_Bill As PELBEDOR.Bill
+        Dim temp_Bill As JalbeNia.Business.PELBEDOR_Net.Bill
         Dim Item_Counter As Integer
         Item_Counter = 0
         ' The log is cleared so that it shows only the messages raised during this print.

@@ -193,7 +193,7 @@ Public Class PELBEDOR_Net
     ''' One driver instance per wrapper, created with it. WithEvents is what lets the Handles
     ''' clauses below receive the driver's events.
     ''' </summary>
-    Private WithEvents myPELBEDOR As New Main
+    Private WithEvents myPELBEDOR As Main = CreateObject("PELBEDOR.Main")
 
     Public Event Errors(ByVal Description As String)
     Public Event Printing(ByVal Description As String)
@@ -262,7 +262,7 @@ Public Class PELBEDOR_Net
 
     Public Function get_ECR_Firmware() As String
         Try
-            Return myPELBEDOR.ECR_Firmware
+            Return myPELBEDOR.get_ECR_Firmware()
         Catch ex As Exception
             Throw ex
         End Try
@@ -270,7 +270,7 @@ Public Class PELBEDOR_Net
 
     Public Function get_ECR_SerialNumber() As String
         Try
-            Return myPELBEDOR.ECR_SerialNumber
+            Return myPELBEDOR.get_ECR_SerialNumber()
         Catch ex As Exception
             Throw ex
         End Try
@@ -278,7 +278,7 @@ Public Class PELBEDOR_Net
 
     Public Function get_ECR_SetUpSuggested() As String
         Try
-            Return myPELBEDOR.ECR_SetUpSuggested
+            Return myPELBEDOR.get_ECR_SetUpSuggested()
         Catch ex As Exception
             Throw ex
         End Try
@@ -286,7 +286,7 @@ Public Class PELBEDOR_Net
 
     Public Function get_ECRSetup() As ECRSetUp
         Try
-            Return convertECRSetUpToNet(myPELBEDOR.ECRSetup)
+            Return convertECRSetUpToNet(myPELBEDOR.get_ECRSetup())
         Catch ex As Exception
             Throw ex
         End Try
@@ -294,7 +294,7 @@ Public Class PELBEDOR_Net
 
     Public Function get_Picture(ByVal ECR As ECRPictureModels) As System.Drawing.Image
         Try
-            Return myPELBEDOR.Picture(ECR)
+            Return System.Drawing.Image.FromHbitmap(New IntPtr(myPELBEDOR.get_Picture(ECR).Handle))
         Catch ex As Exception
             Throw ex
         End Try
@@ -302,7 +302,7 @@ Public Class PELBEDOR_Net
 
     Public Function get_Version() As String
         Try
-            Return myPELBEDOR.Version
+            Return myPELBEDOR.get_Version()
         Catch ex As Exception
             Throw ex
         End Try
@@ -374,6 +374,14 @@ Public Class PELBEDOR_Net
     Public Sub ShowMessage(ByVal Where As WhichDisplay, ByVal MessageToShow As String)
         Try
             myPELBEDOR.ShowMessage(Where, MessageToShow)
+        Catch ex As Exception
+            Throw ex
+        End Try
+    End Sub
+
+    Public Sub set_ECR_Setup(ByVal ECRInfo As ECRSetUp)
+        Try
+            myPELBEDOR.set_ECR_Setup(convertECRSetUpToVB6(ECRInfo))
         Catch ex As Exception
             Throw ex
         End Try
