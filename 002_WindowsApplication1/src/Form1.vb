@@ -163,7 +163,7 @@ Public Class Form1
         Text_log.Clear()
 
         Dim tem As String = Text_ToPrint.Text
-        Dim filas() As String = tem.Split(Chr(13))
+        Dim filas() As String = Split(Replace(tem, vbCrLf, vbLf), vbLf)
         ' There is one item slot per row of text, so a trailing blank line still adds an item with
         ' default values.
         ReDim temp_Bill.Items(0 To filas.Length - 1)
@@ -181,10 +181,12 @@ Public Class Form1
             temp_Bill.Items(Item_Counter).Description.Description_1 = partes(5)
             temp_Bill.Items(Item_Counter).Description.Description_2 = partes(6)
         Next
+        Err.Clear()
 
         PrepareECR()
         temp_Bill.BillPayment.Payed = Me.Text_TotalPayed.Text
         temp_Bill.BillPayment.PaymentType = Me.Text_PaymentType.Text
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation) : Exit Sub
         ' Only the exact, case-sensitive string "ok" counts as success.
         If (PELBEDOR_1.Print_Bill(temp_Bill) <> "ok") Then
             MsgBox("Problem printing", MsgBoxStyle.Exclamation)
