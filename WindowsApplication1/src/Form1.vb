@@ -5,7 +5,7 @@ Public Class Form1
         Log("Return to the customer: " & Money)
     End Sub
 
-    Private Sub PELBEDOR_1_ECRSetUp(ByVal Information As String) Handles PELBEDOR_1.SetUp
+    Private Sub PELBEDOR_1_SetUp(ByVal Information As String) Handles PELBEDOR_1.SetUp
         Log(Information)
     End Sub
 
@@ -136,8 +136,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button_Get_Setup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Get_Setup.Click
-        Dim t As JalbeNia.Business.PELBEDOR_Net.ECRSetUp
-        t = PELBEDOR_1.get_ECRSetup()
+        PELBEDOR_1.get_ECRSetup()
     End Sub
 
     Private Sub Button_version_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_version.Click
@@ -162,8 +161,7 @@ Public Class Form1
         ' The log is cleared so that it shows only the messages raised during this print.
         Text_log.Clear()
 
-        Dim tem As String = Text_ToPrint.Text
-        Dim filas() As String = Split(Replace(tem, vbCrLf, vbLf), vbLf)
+        Dim filas() As String = Split(Replace(Text_ToPrint.Text, vbCrLf, vbLf), vbLf)
         ' There is one item slot per row of text, so a trailing blank line still adds an item with
         ' default values.
         ReDim temp_Bill.Items(0 To filas.Length - 1)
